@@ -1,4 +1,5 @@
 Imports System.ServiceModel
+Imports System.Threading
 
 Namespace CDServiceReference
 
@@ -18,7 +19,15 @@ Namespace CDServiceReference
 		Implements ICDService
 
 		Public Function GetCategoryDescription(ByVal code As String) As String Implements ICDService.GetCategoryDescription
-			Return Me.Channel.GetCategoryDescription(code)
+			' Mono's HTTP channel posts its completions to the caller's SynchronizationContext: on the
+			' window's thread, which waits here, the call would hang until it times out. Call without it.
+			Dim context = SynchronizationContext.Current
+			SynchronizationContext.SetSynchronizationContext(Nothing)
+			Try
+				Return Me.Channel.GetCategoryDescription(code)
+			Finally
+				SynchronizationContext.SetSynchronizationContext(context)
+			End Try
 		End Function
 
 	End Class
