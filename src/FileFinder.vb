@@ -51,8 +51,8 @@ Public Class FileFinder
 
     Private Sub gv_Files_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles gv_Files.CellClick
         Try
-            ' Clicks on row headers give a column index of -1 and are ignored.
-            If e.ColumnIndex > -1 Then
+            ' Clicks on row or column headers give an index of -1 and are ignored.
+            If e.ColumnIndex > -1 And e.RowIndex > -1 Then
 
                 Select Case Me.gv_Files.Columns(e.ColumnIndex).Name
                     Case "Open"
