@@ -7,8 +7,8 @@ Imports System.Collections.Specialized
 Public Class DirectorySearch
 
 	''' <summary>
-	''' Rows build up across every SearchDirectory call, including each recursive one, and nothing
-	''' here clears them.
+	''' Rows build up across every SearchDirectory call, including each recursive one;
+	''' GetFilesFromMultipleDirectories clears them before each search.
 	''' </summary>
 	Public FileTable As New FilesTableDataTable
 
@@ -18,24 +18,23 @@ Public Class DirectorySearch
 		If Not directory Is Nothing And Not searchTerm Is Nothing Then
 			Try
 				'' Refresh app config file
-				System.Configuration.ConfigurationManager.RefreshSection("appsettings")
+				System.Configuration.ConfigurationManager.RefreshSection("appSettings")
 
 				'' Retrieve file ext values from app config file
 				Dim appsettings As NameValueCollection
 				appsettings = ConfigurationManager.AppSettings()
 				' Entries are split on commas only; spaces around each entry are trimmed when
-				' compared. If the fileExts key is absent, Split throws and the search fails with
-				' DirectorySearchException.
+				' compared, and an empty entry matches nothing. If the fileExts key is absent, Split
+				' throws and the search fails with DirectorySearchException.
 				Dim fileExts = appsettings.Item("fileExts").Split(",")
 
 				'' iterate through the directories
 				For Each file As String In IO.Directory.GetFiles(directory, searchTerm)
 
 					For Each ext As String In fileExts
-						' This is a substring test on the whole lower-cased path, not on the
-						' extension alone. A path containing two listed entries gets one row per
-						' entry.
-						If file.ToLower.Contains(ext.Trim.ToLower) Then
+						' The lower-cased path must end with the entry. A path ending with two
+						' listed entries gets one row per entry.
+						If ext.Trim <> "" And file.ToLower.EndsWith(ext.Trim.ToLower) Then
 							Dim row As FilesTableRow = FileTable.NewRow()
 							row.FileName = Path.GetFileName(file)
 							row.FilePath = file
@@ -51,6 +50,8 @@ Public Class DirectorySearch
 					' message prefix repeats once per depth.
 					SearchDirectory(folder, searchTerm)
 				Next
+			Catch ex As UnauthorizedAccessException
+				'' a folder the user cannot read is skipped
 			Catch ex As Exception
 				Throw New DirectorySearchException("Search Directory Failed: " + ex.Message)
 			End Try
@@ -65,6 +66,7 @@ Public Class DirectorySearch
 
 		If Not directories Is Nothing And Not searchTerm Is Nothing Then
 			Try
+				Me.FileTable.Clear()
 				'' Execute the search recursivley for each directory
 				For Each dir As String In directories
 					Me.SearchDirectory(dir.Trim, searchTerm)

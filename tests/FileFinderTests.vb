@@ -5,7 +5,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ' The jobs as a user runs them: FileFinder and its dialogs, joined as the program joins them.
-' tests/App.config lists /tmp/RenleVex.Tests/one and two, and the extensions .doc and .TXT; the
+' tests/App.config lists /tmp/RenleVex.Tests/one and two, and the extensions ".doc, .TXT,"; the
 ' category service stand-in (stubs/CDService) is running.
 Public Class FileFinderTests
 
@@ -94,7 +94,7 @@ Public Class FileFinderTests
 		finder.Show()
 		Dim dialog = Function() CType(RenleVex.My.MyProject.Forms.FileExtensionManagerDialog, Form)
 		Assert.Equal("/changed", EditSetting(finder.FileExtensionsToolStripMenuItem, dialog, "fileExts", "OK_Button"))
-		Assert.Equal(".doc, .TXT", EditSetting(finder.FileExtensionsToolStripMenuItem, dialog, "fileExts", "Cancel_Button"))
+		Assert.Equal(".doc, .TXT,", EditSetting(finder.FileExtensionsToolStripMenuItem, dialog, "fileExts", "Cancel_Button"))
 	End Sub
 
 	<Fact>
