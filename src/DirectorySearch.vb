@@ -73,7 +73,7 @@ Public Class DirectorySearch
 				Next
 
 				'' Return the table of results
-				Return Me.FileTableAdapter(Me.FileTable.DefaultView.ToTable(True, New [String]() {"FileName", "FilePath", "FileType", "Description"}))
+				Return Me.FileTableAdapter(Me.FileTable.DefaultView.ToTable(True, New String() {"FileName", "FilePath", "FileType", "Description"}))
 			Catch ex As Exception
 				Throw New DirectorySearchException("Get Files From Multiple Directories Failed: " + ex.Message)
 			End Try
