@@ -59,15 +59,15 @@ Public Class FileFinder
 
                         Dim row As DataGridViewRow = Me.gv_Files.Rows(e.RowIndex)
 
-                        Dim URILink As String = "file://" & row.Cells(4).Value.ToString().Replace("\\", "/").Replace("\", "/")
+                        Dim URILink As String = "file://" & row.Cells(FilePathDataGridViewTextBoxColumn.Index).Value.ToString().Replace("\\", "/").Replace("\", "/")
                         System.Diagnostics.Process.Start(URILink)
 
 
                     Case "Link"
 
                         Dim row As DataGridViewRow = Me.gv_Files.Rows(e.RowIndex)
-                        txt_html.Text = "<a href=" & Chr(34) & row.Cells(4).Value.ToString().Replace("\", "/") & Chr(34) & ">" & row.Cells(3).Value.ToString() & "</a>"
-                        txt_file.Text = "file://" & row.Cells(4).Value.ToString().Replace("\", "/")
+                        txt_html.Text = "<a href=" & Chr(34) & row.Cells(FilePathDataGridViewTextBoxColumn.Index).Value.ToString().Replace("\", "/") & Chr(34) & ">" & row.Cells(FileNameDataGridViewTextBoxColumn.Index).Value.ToString() & "</a>"
+                        txt_file.Text = "file://" & row.Cells(FilePathDataGridViewTextBoxColumn.Index).Value.ToString().Replace("\", "/")
                 End Select
             End If
         Catch ex As Exception
