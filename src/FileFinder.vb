@@ -44,7 +44,7 @@ Public Class FileFinder
         If elapsedTime.TotalMilliseconds < 10000 Then
             ToolStripStatusLabel1.Text = String.Format("Completed in {0} milliseconds", elapsedTime.TotalMilliseconds)
         Else
-            ToolStripStatusLabel1.Text = String.Format("Completed in... Well, lets just be thankful that is over")
+            ToolStripStatusLabel1.Text = "Completed in... Well, lets just be thankful that is over"
         End If
 
     End Sub
